@@ -24,8 +24,14 @@ Namespace net.calvirix_computing.www
         
         Public Sub New()
             MyBase.New
-            ' Default endpoint. Url may be reassigned per instance.
-            Me.Url = "https://www.samplecoders.example/codelookup/codelookupws.asmx"
+            ' The endpoint comes from the appSettings key when present, else the default endpoint.
+            ' Url may be reassigned per instance.
+            Dim urlSetting As String = System.Configuration.ConfigurationManager.AppSettings("CodeLookupClient.net.calvirix_computing.www.CodeLookup")
+            If (Not (urlSetting) Is Nothing) Then
+                Me.Url = urlSetting
+            Else
+                Me.Url = "https://www.samplecoders.example/codelookup/codelookupws.asmx"
+            End If
         End Sub
         
         <System.Web.Services.Protocols.SoapHeaderAttribute("AuthHeaderValue"),  _

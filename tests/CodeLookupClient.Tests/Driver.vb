@@ -4,7 +4,16 @@ Imports System.Reflection
 ''' Helpers for driving the forms: a modal window (MsgBox, dialog, or the main form shown by
 ''' modMain) is handed to a check and closed from a timer, so no test hangs on it.
 ''' </summary>
-Friend Module Modal
+Friend Module Driver
+
+    ''' <summary>A shown main form, as modMain shows it, with these credentials in the Setup tab.</summary>
+    Function ShowMain(ByVal sUser As String, ByVal sPassword As String) As frmMain
+        Dim frm As New frmMain
+        frm.Show()
+        frm.txtUser.Text = sUser
+        frm.txtPassword.Text = sPassword
+        Return frm
+    End Function
 
     Function CloseModal(ByVal act As Action, Optional ByVal look As Action(Of Form) = Nothing) As Form
         Dim seen As Form = Nothing
@@ -24,9 +33,12 @@ Friend Module Modal
         Return seen
     End Function
 
-    ''' <summary>The text of the MsgBox that act shows (read from Mono's message box form).</summary>
-    Function MsgText(ByVal act As Action) As String
-        Dim f As Form = CloseModal(act)
+    ''' <summary>
+    ''' Clicks the button; returns the text of the MsgBox the click shows (read from Mono's message box
+    ''' form), or Nothing when it shows none.
+    ''' </summary>
+    Function Click(ByVal oButton As Button) As String
+        Dim f As Form = CloseModal(AddressOf oButton.PerformClick)
         If f Is Nothing Then Return Nothing
         Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
     End Function
