@@ -30,9 +30,15 @@ Public Class frmRegister
     End Sub
 
     ''' <summary>
-    ''' Opens the address in the user's default browser.
+    ''' Opens the address in the user's default browser. Mono finds xdg-open for a URL but does not run
+    ''' it, so under Linux xdg-open is started directly.
     ''' </summary>
     Private Sub UserRegister()
-        System.Diagnostics.Process.Start("https://www.samplecoders.example/register/csregister.aspx")
+        Const sUrl As String = "https://www.samplecoders.example/register/csregister.aspx"
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", sUrl)
+        Else
+            System.Diagnostics.Process.Start(sUrl)
+        End If
     End Sub
 End Class

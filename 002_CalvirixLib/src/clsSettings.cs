@@ -16,7 +16,7 @@ namespace Calvirix.Lib
     {
 
         private System.Drawing.Rectangle moWindowRec = new Rectangle(10,10,600,480);
-        private string msUserName = "guest@demo-net.example", msPassword = "", msProxyServer = "";
+        private string msUserName = "guest@vendor.example", msPassword = "", msProxyServer = "";
 
         private const string mscSettingFile = "UserSettings.xml";
 
@@ -85,7 +85,7 @@ namespace Calvirix.Lib
             {
                 // On first run the defaults are written at once, so the next Load finds a file and
                 // takes the deserialize branch.
-                oSettings.UserName = "guest@demo-com.example";
+                oSettings.UserName = "guest@vendor.example";
                 oSettings.Password = "";
                 Save(oSettings);
             }

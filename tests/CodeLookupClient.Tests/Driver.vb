@@ -6,12 +6,18 @@ Imports System.Reflection
 ''' </summary>
 Friend Module Driver
 
-    ''' <summary>A shown main form, as modMain shows it, with these credentials in the Setup tab.</summary>
-    Function ShowMain(ByVal sUser As String, ByVal sPassword As String) As frmMain
+    ''' <summary>
+    ''' A main form shown as modMain shows it, on a first start (no settings file), with the given
+    ''' credentials in the Setup tab, or the defaults when none are given.
+    ''' </summary>
+    Function ShowMain(Optional ByVal sUser As String = Nothing, Optional ByVal sPassword As String = "") As frmMain
+        Array.ForEach(SettingsFiles(), AddressOf File.Delete)
         Dim frm As New frmMain
         frm.Show()
-        frm.txtUser.Text = sUser
-        frm.txtPassword.Text = sPassword
+        If sUser IsNot Nothing Then
+            frm.txtUser.Text = sUser
+            frm.txtPassword.Text = sPassword
+        End If
         Return frm
     End Function
 
@@ -25,7 +31,7 @@ Friend Module Driver
                                If seen Is Nothing Then Exit Sub
                                t.Stop()
                                If look IsNot Nothing Then look(seen)
-                               seen.Close()
+                               If seen.Visible Then seen.Close()
                            End Sub
         t.Start()
         act()

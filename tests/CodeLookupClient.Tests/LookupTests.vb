@@ -1,7 +1,10 @@
+Imports System.Net
+Imports System.Net.Sockets
+
 Public Class LookupTests
 
-    Private Const mscUser As String = "registered@vendor.example"
-    Private Const mscPassword As String = "Coder2005"
+    Friend Const mscUser As String = "registered@vendor.example"
+    Friend Const mscPassword As String = "Coder2005"
 
     <Fact>
     Public Sub HcpcsLookupShowsShortAndLongDescription()
@@ -63,6 +66,34 @@ Public Class LookupTests
             Assert.Equal("", frm.txtShort.Text)
         Finally
             frm.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The tests reach the service as codelookup.test through the default proxy in App.config; a proxy
+    ''' server named in Setup must take its place, so the request line arrives here.
+    ''' </summary>
+    <Fact>
+    Public Sub LookupGoesThroughProxyServerFromSetup()
+        Dim oProxy As New TcpListener(IPAddress.Loopback, 0)
+        oProxy.Start()
+        Dim sRequest As String = Nothing
+        Dim oServe As Task = oProxy.AcceptTcpClientAsync().ContinueWith(
+            Sub(t)
+                Using oClient As TcpClient = t.Result
+                    sRequest = New StreamReader(oClient.GetStream()).ReadLine()
+                End Using
+            End Sub)
+        Dim frm As frmMain = ShowMain(mscUser, mscPassword)
+        Try
+            frm.txtProxyServer.Text = " http://localhost:" & CType(oProxy.LocalEndpoint, IPEndPoint).Port & " "
+            frm.txtCode.Text = "J1100"
+            Assert.StartsWith("Web Service failed.", Click(frm.cmdGetHcpcs))
+            Assert.True(oServe.Wait(5000))
+            Assert.Equal("POST http://codelookup.test:8080/codelookup/codelookupws.asmx HTTP/1.1", sRequest)
+        Finally
+            frm.Close()
+            oProxy.Stop()
         End Try
     End Sub
 
