@@ -30,14 +30,15 @@ Public Class TrialTests
     End Sub
 
     ''' <summary>
-    ''' A recording xdg-open first on PATH stands for the desktop's opener, so no browser starts.
+    ''' A recording xdg-open first on PATH stands for the desktop's opener, so no browser starts. It
+    ''' writes its record whole (by a rename), so the test never reads it half written.
     ''' </summary>
     <Fact>
     Public Sub RegisterButtonOpensSignUpPageAndClosesDialog()
         Dim sBin As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(sBin)
         Dim sOpened As String = Path.Combine(sBin, "opened")
-        File.WriteAllText(Path.Combine(sBin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" > '" & sOpened & "'" & vbLf)
+        File.WriteAllText(Path.Combine(sBin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" > '" & sOpened & ".part' && mv '" & sOpened & ".part' '" & sOpened & "'" & vbLf)
         Process.Start("chmod", "+x " & Path.Combine(sBin, "xdg-open")).WaitForExit()
         Dim sPath As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", sBin & ":" & sPath)
