@@ -53,10 +53,14 @@ Partial Public Class frmMain
 
     Private Sub frmMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
 
-        ' windows
+        ' windows: the normal bounds, also when the form is closed minimized or maximized
         With moSetting
-            .WindowPosition = Location
-            .WindowSize = Size
+            If WindowState = FormWindowState.Normal Then
+                .WindowPosition = Location
+                .WindowSize = Size
+            Else
+                .WindowRect = RestoreBounds
+            End If
         End With
 
         ' save
@@ -77,6 +81,7 @@ Partial Public Class frmMain
     Private Sub mnuHelpAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpAbout.Click
         Dim ofrm As New frmAbout
         ofrm.ShowDialog()
+        ofrm.Dispose()
     End Sub
 
 #End Region

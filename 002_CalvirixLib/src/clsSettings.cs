@@ -4,6 +4,8 @@ using System.Xml;
 using System.Xml.Serialization;
 using System.Windows.Forms;
 using System.Drawing;
+using System.Security.Cryptography;
+using System.Text;
 
 
 namespace Calvirix.Lib
@@ -51,6 +53,16 @@ namespace Calvirix.Lib
 
         public string UserName { get { return msUserName; } set { msUserName = value; } }
         public string Password { get { return msPassword; } set { msPassword = value; } }
+        /// <summary>
+        /// The password as it is stored in the file: encrypted for the current user. A clear
+        /// Password element from an older file is still read, but it is no longer written.
+        /// </summary>
+        public string ProtectedPassword
+        {
+            get { return Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(msPassword), null, DataProtectionScope.CurrentUser)); }
+            set { msPassword = Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(value), null, DataProtectionScope.CurrentUser)); }
+        }
+        public bool ShouldSerializePassword() { return false; }
         public string ProxyServer { get { return msProxyServer; } set { msProxyServer = value; } }
 
         /// <summary>
@@ -64,22 +76,22 @@ namespace Calvirix.Lib
             if (File.Exists(sSettingFile))
             {
                 // XmlSerializer needs a public parameterless constructor and only round-trips
-                // public read/write properties, so WindowRect, UserName, Password and ProxyServer
-                // are what reach the file.
+                // public read/write properties, so WindowRect, UserName, ProtectedPassword and
+                // ProxyServer are what reach the file.
                 XmlSerializer xs = new XmlSerializer(oSettings.GetType());
-                StreamReader sr = new StreamReader(sSettingFile);
                 XmlReaderSettings xrs = new XmlReaderSettings();
                 // DTDs are prohibited and no resolver is set, so the settings file cannot pull in
                 // external entities or documents while it is parsed.
                 xrs.DtdProcessing = DtdProcessing.Prohibit;
                 xrs.XmlResolver = null;
-                XmlReader xr = XmlReader.Create(sr, xrs);
-                // Deserialize builds a new object and the ref parameter is overwritten, so the
-                // caller's instance is replaced, not filled in; fields missing from the file keep
-                // the constructor defaults.
-                oSettings = (clsSettings)xs.Deserialize(xr);
-                xr.Close();
-                sr.Close();
+                using (StreamReader sr = new StreamReader(sSettingFile))
+                using (XmlReader xr = XmlReader.Create(sr, xrs))
+                {
+                    // Deserialize builds a new object and the ref parameter is overwritten, so the
+                    // caller's instance is replaced, not filled in; fields missing from the file keep
+                    // the constructor defaults.
+                    oSettings = (clsSettings)xs.Deserialize(xr);
+                }
             }
             else
             {
@@ -121,10 +133,10 @@ namespace Calvirix.Lib
             /// Create the serializer and the stream
             XmlSerializer xs = new XmlSerializer(oSettings.GetType());
             // StreamWriter overwrites any existing file.
-            StreamWriter sw = new StreamWriter(sFolder);
-
-            xs.Serialize(sw, (object)oSettings);
-            sw.Close();
+            using (StreamWriter sw = new StreamWriter(sFolder))
+            {
+                xs.Serialize(sw, (object)oSettings);
+            }
         }
 
         /// <summary>

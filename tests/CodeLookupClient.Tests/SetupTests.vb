@@ -10,6 +10,8 @@ Public Class SetupTests
         frm.txtPassword.Text = "Coder2005"
         frm.txtProxyServer.Text = "http://proxy.example:3128"
         frm.cmdSave.PerformClick()
+        Dim sFile As String = SettingsFiles()(0)
+        Assert.DoesNotContain("Coder2005", File.ReadAllText(sFile))
         Dim oSaved As New clsSettings()
         clsSettings.Load(oSaved)
         Assert.Equal("registered@vendor.example", oSaved.UserName)
@@ -30,6 +32,12 @@ Public Class SetupTests
         Assert.Equal("Coder2005", frm.txtPassword.Text)
         Assert.Equal("http://proxy.example:3128", frm.txtProxyServer.Text)
         frm.Close()
+
+        ' a file written before the password was protected keeps its clear password
+        File.WriteAllText(sFile, "<clsSettings><UserName>registered@vendor.example</UserName><Password>Coder2005</Password></clsSettings>")
+        oSaved = New clsSettings()
+        clsSettings.Load(oSaved)
+        Assert.Equal("Coder2005", oSaved.Password)
     End Sub
 
     <Fact>
