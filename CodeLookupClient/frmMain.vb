@@ -133,8 +133,6 @@ Partial Public Class frmMain
         End If
 
 
-        Dim oAuth As New net.calvirix_computing.www.AuthHeader
-
         Dim oCode As New net.calvirix_computing.www.CodeLookup
         With oCode
             SetupUserInfo(.AuthHeaderValue)
@@ -175,8 +173,6 @@ Partial Public Class frmMain
             MsgBox("You did not enter an ICD-9 code.", MsgBoxStyle.Information)
             Exit Sub
         End If
-
-        Dim oAuth As New net.calvirix_computing.www.AuthHeader
 
         Dim oCode As New net.calvirix_computing.www.CodeLookup
 
