@@ -135,7 +135,7 @@ namespace Calvirix.Lib
             // StreamWriter overwrites any existing file.
             using (StreamWriter sw = new StreamWriter(sFolder))
             {
-                xs.Serialize(sw, (object)oSettings);
+                xs.Serialize(sw, oSettings);
             }
         }
 
